@@ -86,7 +86,7 @@ Public Class KnowledgePaksSearch
 
     ReadOnly Property MaxPage() As Integer
         Get
-            Return CInt(Hits / ResultsPerPage + 1)
+            Return CInt(Math.Ceiling(Hits / ResultsPerPage))
         End Get
     End Property
 
