@@ -86,17 +86,17 @@ Public Class KbOnlineServer
         'Only the channels named in the Authstring are searched
         Dim channels As String() = Regex.Match(form("Authstring"), "SLIC_BITE=(.*?)RACID=").Groups(1).Value.Split(","c)
         Dim words As String() = SplitWords(form("QueryText"))
-        Dim hits = From knObject In Me.data.Root.Elements("KnowledgeObject") _
-                   Where channels.Contains(knObject.@Channel) _
-                   Let objectWords = SplitWords(knObject.@Title & " " & knObject.@Description) _
-                   Let score = CSng(words.Count(Function(w) objectWords.Contains(w)) / words.Length) _
-                   Where score > 0 _
-                   Order By score Descending, knObject.@Id _
-                   Select knObject, score
+        Dim hits = (From knObject In Me.data.Root.Elements("KnowledgeObject") _
+                    Where channels.Contains(knObject.@Channel) _
+                    Let objectWords = SplitWords(knObject.@Title & " " & knObject.@Description) _
+                    Let score = CSng(words.Count(Function(w) objectWords.Contains(w)) / words.Length) _
+                    Where score > 0 _
+                    Order By score Descending, knObject.@Id _
+                    Select knObject, score).ToList()
         Dim pageSize As Integer = Integer.Parse(form("numhits"))
         Dim page As Integer = Integer.Parse(form("CurrentPage"))
 
-        Dim results As XElement = <RESULTS><HITS><%= hits.Count() %></HITS></RESULTS>
+        Dim results As XElement = <RESULTS><HITS><%= hits.Count %></HITS></RESULTS>
         For Each hit In hits.Skip((page - 1) * pageSize).Take(pageSize)
             results.Add(<KNOBJECT>
                             <KEY DOC-ID=<%= hit.knObject.@Id %> DOC-TYPE=<%= hit.knObject.@Type %>/>
