@@ -108,7 +108,7 @@ Public Class KnowledgePaksSearch
             Throw New InvalidOperationException("UserName must be assigned a value prior to connecting to Knowledge-Paks Online server")
         End If
 
-        myPostData = String.Format("username={0}&password={1}", Me.UserName, Me.Password)
+        myPostData = String.Format("username={0}&password={1}", HttpUtility.UrlEncode(Me.UserName), HttpUtility.UrlEncode(Me.Password))
         Dim channelResults As String = CommonProcedures.SendPostRequest(LoginUrl, myPostData, Me.ProxyCredentials)
 
         Dim xmlChannels As XmlDocument
@@ -156,10 +156,6 @@ Public Class KnowledgePaksSearch
             Return New KnowledgePaksDataSet.SearchResultsDataTable
         End If
 
-        'Throw an error if the user is asking for a page greater than the number of possible pages
-        If Me.Hits > 0 AndAlso resultPageNumber > Me.MaxPage Then
-            Throw New ApplicationException("Requested page number is out of range.")
-        End If
         Me.Hits = 0
 
         If Not Me.IsConnected Then
@@ -167,12 +163,17 @@ Public Class KnowledgePaksSearch
         End If
 
         queryText = HttpUtility.UrlEncode(queryText)
-        Dim myData As String = "Authstring=" & Me.authString & "&QueryText=" & queryText _
+        Dim myData As String = "Authstring=" & HttpUtility.UrlEncode(Me.authString) & "&QueryText=" & queryText _
                 & "&numhits=" & Me.ResultsPerPage & "&CurrentPage=" & resultPageNumber _
-                & "&username=" & Me.UserName
+                & "&username=" & HttpUtility.UrlEncode(Me.UserName)
 
         Dim searchResults As String = CommonProcedures.SendPostRequest(SearchUrl, myData, Me.ProxyCredentials)
         ParseSearchResults(searchResults)
+
+        'Throw an error if the user is asking for a page greater than the number of possible pages
+        If Me.Hits > 0 AndAlso resultPageNumber > Me.MaxPage Then
+            Throw New ApplicationException("Requested page number is out of range.")
+        End If
         Return Me.resultsTable
     End Function
 
@@ -197,8 +198,8 @@ Public Class KnowledgePaksSearch
             newRow.Description = ResultsList.Item(i).SelectSingleNode("DESCRIPTION").InnerText
             newRow.Taxonomy = ResultsList.Item(i).SelectSingleNode("TAXONOMY_PATH_0").InnerText
             newRow.ChannelAlias = ResultsList.Item(i).SelectSingleNode("CHANNEL").Attributes("NAME").Value
-            newRow.ResultScore = Single.Parse(ResultsList.Item(i).SelectSingleNode("SCORE").InnerText)
-            newRow.ViewSolutionUrl = ViewLinkUrl & "&k2dockey=" & newRow.SolutionId & "&username=" & Me.UserName
+            newRow.ResultScore = Single.Parse(ResultsList.Item(i).SelectSingleNode("SCORE").InnerText, Globalization.CultureInfo.InvariantCulture)
+            newRow.ViewSolutionUrl = ViewLinkUrl & "&k2dockey=" & newRow.SolutionId & "&username=" & HttpUtility.UrlEncode(Me.UserName)
             Me.resultsTable.AddSearchResultsRow(newRow)
         Next
         Me.Hits = Integer.Parse(xmlResults.DocumentElement.SelectSingleNode("/RESULTS/HITS").InnerText)
