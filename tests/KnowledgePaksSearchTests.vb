@@ -36,6 +36,7 @@ Public Class KnowledgePaksSearchTests
         Assert.True(kpaks.IsConnected)
         Assert.False(kpaks.Connect("jsmith", "wrong"))
         Assert.False(kpaks.IsConnected)
+        Assert.True(kpaks.Connect("akhan", "R&D+Ops=1"))
         Assert.Throws(Of InvalidOperationException)(Function() New KnowledgePaksSearch().Connect())
     End Sub
 

@@ -62,7 +62,7 @@ Public Class KbOnlineServer
     End Sub
 
     Private Shared Function ReadForm(ByVal request As HttpListenerRequest) As NameValueCollection
-        'The Authstring arrives unencoded: split on & and each pair on its first =
+        'Split on & and each pair on its first =, then decode the value
         Dim form As New NameValueCollection
         Using reader As New StreamReader(request.InputStream)
             For Each pair As String In reader.ReadToEnd().Split("&"c)
