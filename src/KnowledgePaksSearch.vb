@@ -14,7 +14,7 @@ Public Class KnowledgePaksSearch
 
     Private kpaksUserName As String
     Private kpaksPassword As String
-    Private numberOfHits As Integer
+    Private hitsPerPage As Integer
     Private loggedIn As Boolean
     Private authString As String
     Private resultCount As Long
@@ -55,13 +55,13 @@ Public Class KnowledgePaksSearch
 
     Property ResultsPerPage() As Integer
         Get
-            Return Me.numberOfHits
+            Return Me.hitsPerPage
         End Get
         Set(ByVal Value As Integer)
             If Value < 1 Or Value > 250 Then
                 Throw New ArgumentOutOfRangeException("value", "Value must be between 1 and 250")
             Else
-                Me.numberOfHits = Value
+                Me.hitsPerPage = Value
             End If
         End Set
     End Property
